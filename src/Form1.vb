@@ -63,7 +63,7 @@ Public Class Form1
             '本文
             msg2.Body = msg
             'SMTPサーバーを指定してSmtpClientオブジェクトを作成する
-            Dim smtp As New SmtpClient("smtp.mail.example")
+            Dim smtp As New SmtpClient()
             'SmtpClient.Sendメソッドを呼び出し、メッセージを送信する
             smtp.Send(msg2)
             MessageBox.Show("メールを送信しました。", "送信終了")
