@@ -19,13 +19,13 @@ Public Class Form2
         Dim angoudata(0) As Byte
         Dim sd() As String = TextBox1.Text.Split(","c)
         Dim i As Integer
-        For i = 0 To sd.Length - 2
-            ReDim Preserve angoudata(i)
-            angoudata(i) = CByte(sd(i))
-        Next
-        Dim ms As New MemoryStream(angoudata)
-
         Try
+            For i = 0 To sd.Length - 2
+                ReDim Preserve angoudata(i)
+                angoudata(i) = CByte(sd(i))
+            Next
+            Dim ms As New MemoryStream(angoudata)
+
             ' 複合化オブジェクトの作成
             Dim cse As New CryptoStream(ms, _
                                         rijndael.CreateDecryptor(angouKey, _

@@ -34,4 +34,17 @@ Public Class DecryptTests
         End Using
     End Sub
 
+    <Fact>
+    Public Sub ListWithAWordEndsInMsgBox()
+        Using form As New automail.Form2
+            form.Show()
+            form.TextBox1.Text = "abc,"
+            Dim box = CloseBoxOf(AddressOf form.Button3.PerformClick)
+
+            Assert.Equal("Conversion from string ""abc"" to type 'Byte' is not valid.", box)
+            Assert.Equal("", form.Label2.Text)
+            Assert.False(form.IsDisposed)
+        End Using
+    End Sub
+
 End Class
