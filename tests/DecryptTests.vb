@@ -21,27 +21,16 @@ Public Class DecryptTests
         End Using
     End Sub
 
-    <Fact>
-    Public Sub ListThatIsNoWholeBlockEndsInMsgBox()
+    <Theory>
+    <InlineData("1,2,3,", "Length of the data to decrypt is invalid.")>
+    <InlineData("abc,", "Conversion from string ""abc"" to type 'Byte' is not valid.")>
+    Public Sub BadListEndsInMsgBox(ByVal list As String, ByVal message As String)
         Using form As New automail.Form2
             form.Show()
-            form.TextBox1.Text = "1,2,3,"
+            form.TextBox1.Text = list
             Dim box = CloseBoxOf(AddressOf form.Button3.PerformClick)
 
-            Assert.Equal("Length of the data to decrypt is invalid.", box)
-            Assert.Equal("", form.Label2.Text)
-            Assert.False(form.IsDisposed)
-        End Using
-    End Sub
-
-    <Fact>
-    Public Sub ListWithAWordEndsInMsgBox()
-        Using form As New automail.Form2
-            form.Show()
-            form.TextBox1.Text = "abc,"
-            Dim box = CloseBoxOf(AddressOf form.Button3.PerformClick)
-
-            Assert.Equal("Conversion from string ""abc"" to type 'Byte' is not valid.", box)
+            Assert.Equal(message, box)
             Assert.Equal("", form.Label2.Text)
             Assert.False(form.IsDisposed)
         End Using
